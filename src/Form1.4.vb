@@ -1,0 +1,294 @@
+Imports System.IO.Ports
+Imports System.Globalization
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private Sub DateFilter_Click(sender As Object, e As EventArgs) Handles DateFilter.Click
+
+        ' Unhide every row first, so the filter and the counts afterwards see the whole grid.
+        For Each row In DataGridView1.Rows
+            row.Visible = True
+        Next
+
+        Me.Cursor = Cursors.WaitCursor
+
+        Try
+            ' Auto-sizing is off while rows are marked and removed, so columns are not re-measured
+            ' on every change, and it is turned back on afterwards.
+            For Each col As DataGridViewColumn In DataGridView1.Columns
+                col.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
+            Next
+            Dim z As Integer = 0
+            ' Multi-select must be on while marking rows; with it off, selecting one row would
+            ' drop the rows already marked for removal.
+            DataGridView1.MultiSelect = True
+
+            For Each row In DataGridView1.Rows
+
+                ' Cells(2) holds the joint date. Both picker values are cut to midnight, so a row
+                ' dated on DateTimePicker2's day with a time after midnight counts as out of
+                ' range.
+                If Convert.ToDateTime(DataGridView1.Rows(z).Cells(2).Value) < DateTimePicker1.Value.Date Or Convert.ToDateTime(DataGridView1.Rows(z).Cells(2).Value) > DateTimePicker2.Value.Date Then
+                    DataGridView1.Rows(z).Selected = True
+                End If
+
+                ToolStripProgressBar1.Value = (100 / (DataGridView1.RowCount - 1) * z)
+
+                z += 1
+                DataGridView1.Enabled = True
+            Next
+            ' Walk the selection from its end, because each Remove shrinks SelectedRows and would
+            ' shift the positions still to be visited.
+            For i As Integer = DataGridView1.SelectedRows.Count - 1 To 0 Step -1
+                DataGridView1.Rows.Remove(DataGridView1.SelectedRows(i))
+            Next
+            DataGridView1.MultiSelect = False
+            For Each col As DataGridViewColumn In DataGridView1.Columns
+                col.AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
+            Next
+
+            ' The steps below read the first and last rows, so they run only when rows remain.
+            If DataGridView1.Rows.Count <> 0 Then
+                Hilight_Errors()
+                SelectFirstVisible()
+                PopulateInfoBoxes()
+                IdentifyDates()
+                PopulateCharts()
+
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+
+            ' After any failure the grid is emptied rather than left half-filtered.
+            DataGridView1.Rows.Clear()
+
+
+        End Try
+        Me.Cursor = Cursors.Default
+        ToolStripProgressBar1.Value = 0
+
+    End Sub
+
+
+
+
+
+
+    ''' <summary>
+    ''' DataGridViewRow.Clone does not carry cell values, so each value is copied over by hand. The
+    ''' placeholder new row is skipped. The destination columns are rebuilt from the source before
+    ''' the rows are added.
+    ''' </summary>
+    Private Sub Copy_DGV1_To_DGV2()
+        Dim source As DataGridView = DataGridView1
+        Dim destination As DataGridView = DataGridView2
+        Dim rows As New List(Of DataGridViewRow)
+
+        For Each row As DataGridViewRow In source.Rows
+            If Not row.IsNewRow Then
+                Dim tmp As DataGridViewRow = row.Clone
+                For Each cell As DataGridViewCell In row.Cells
+                    tmp.Cells(cell.ColumnIndex).Value = cell.Value
+                Next
+                rows.Add(tmp)
+            End If
+        Next
+
+
+        destination.Columns.Clear()
+        For Each dgvc As DataGridViewColumn In source.Columns
+            destination.Columns.Add(dgvc.Clone)
+
+        Next
+        destination.Rows.AddRange(rows.ToArray)
+    End Sub
+
+    Private Sub Copy_DGV2_To_DGV1()
+
+        Dim source As DataGridView = DataGridView2
+        Dim destination As DataGridView = DataGridView1
+        Dim rows As New List(Of DataGridViewRow)
+
+        For Each row As DataGridViewRow In source.Rows
+            If Not row.IsNewRow Then
+                Dim tmp As DataGridViewRow = row.Clone
+                For Each cell As DataGridViewCell In row.Cells
+                    tmp.Cells(cell.ColumnIndex).Value = cell.Value
+                Next
+                rows.Add(tmp)
+            End If
+        Next
+
+
+        destination.Columns.Clear()
+        For Each dgvc As DataGridViewColumn In source.Columns
+            destination.Columns.Add(dgvc.Clone)
+        Next
+        destination.Rows.AddRange(rows.ToArray)
+
+    End Sub
+
+    ''' <summary>
+    ''' Selects the first cell of the first visible row, and does nothing when every row is hidden.
+    ''' </summary>
+    Sub SelectFirstVisible()
+        For i = 0 To DataGridView1.RowCount - 1
+            If DataGridView1.Rows(i).Visible = True Then
+                DataGridView1.Rows(i).Cells(0).Selected = True
+                Exit Sub
+            End If
+        Next i
+    End Sub
+
+    Sub ConvertTimes()
+        ' False selects the 12-hour clock with AM/PM, and True selects the 24-hour clock.
+        If My.Settings.TimeFormat = False Then
+            For i = 0 To DataGridView1.RowCount - 1
+
+                DataGridView1.Rows(i).Cells(3).Value = Convert.ToDateTime(DataGridView1.Rows(i).Cells(3).Value).ToString("hh:mm tt")
+            Next
+        Else
+            For i = 0 To DataGridView1.RowCount - 1
+
+                DataGridView1.Rows(i).Cells(3).Value = Convert.ToDateTime(DataGridView1.Rows(i).Cells(3).Value).ToString("HH:mm")
+            Next
+
+        End If
+    End Sub
+
+    Sub IdentifyDates()
+
+
+        Dim allowedFormats = New String() {"MM/dd/yyyy", "dd/MM/yyyy"}
+        Dim result As Date
+        Try
+
+            ' IsDate follows the current culture. Otherwise the text is parsed as month-first or
+            ' day-first and written back to the cell as dd/MM/yyyy.
+            If IsDate(DataGridView1.Rows(0).Cells(2).Value.ToString) Then
+                DateTimePicker1.Value = DataGridView1.Rows(0).Cells(2).Value
+            Else
+
+                DateTime.TryParseExact(DataGridView1.Rows(0).Cells(2).Value.ToString, allowedFormats, DateTimeFormatInfo.InvariantInfo, DateTimeStyles.None, result)
+                DataGridView1.Rows(0).Cells(2).Value = result.ToString("dd/MM/yyyy")
+                DateTimePicker1.Value = DataGridView1.Rows(0).Cells(2).Value
+            End If
+
+            If IsDate(DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value.ToString) Then
+                DateTimePicker2.Value = DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value
+            Else
+
+                DateTime.TryParseExact(DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value.ToString, allowedFormats, DateTimeFormatInfo.InvariantInfo, DateTimeStyles.None, result)
+                DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value = result.ToString("dd/MM/yyyy")
+                DateTimePicker2.Value = DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value
+            End If
+
+        Catch ex As Exception
+            MessageBox.Show("IdentifyDates() " & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        ' The label text is appended to the map URL as the place to look up.
+        Process.Start("https://www.google.co.uk/maps/place/" & LinkLabel1.Text)
+    End Sub
+
+    Private Sub TelreTorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TelreTorToolStripMenuItem.Click
+        Form2.Show()
+
+    End Sub
+
+    Private Sub CreditsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreditsToolStripMenuItem.Click
+
+        Form4.Show()
+    End Sub
+
+    Private Sub PopulateCharts()
+        Try
+            Dim TotalErrors As Integer = 0
+            Array.Clear(ErrorArray, 0, ErrorArray.Length)
+
+            For d As Integer = 0 To DataGridView1.Rows.Count - 1
+
+                If DataGridView1.Rows(d).Visible = True Then
+                    ' Cells(4) is the error code and is used directly as the ErrorArray index.
+                    ' Code 0 counts as a good weld.
+                    ErrorArray(DataGridView1.Rows(d).Cells(4).Value.ToString) += 1
+                    TotalErrors += 1
+                End If
+            Next
+
+            ' Percent per visible joint. For example, 40 visible rows give 2.5, so 30 good welds
+            ' show as 75.
+            Dim PercentCalc As Decimal = 100 / TotalErrors
+            Chart1.Titles.Clear()
+            Chart1.Series(0).Points.Clear()
+
+            Chart1.Series(0).Points.AddXY("#PERCENT{P0}", {ErrorArray(0) * PercentCalc})
+            Chart1.Series(0).Points(0).Color = Color.Green
+            Chart1.Series(0).Points(0).LabelForeColor = Color.Yellow
+            Chart1.Series(0).Points(0).LabelFormat = 1
+            Chart1.Series(0).Points.AddXY("#PERCENT{P0}", {(TotalErrors - ErrorArray(0)) * PercentCalc})
+            Chart1.Series(0).Points(1).Color = Color.Red
+            Chart1.Series(0).Points(1).LabelForeColor = Color.Yellow
+            Chart1.Series(0).Points(1).LabelFormat = 1
+
+            Chart1.Series(0).ChartType = DataVisualization.Charting.SeriesChartType.Doughnut
+            Chart1.Series(0)("PieLabelStyle") = "Inside"
+            Chart1.ChartAreas("ChartArea1").Area3DStyle.Enable3D = True
+            Chart1.Series(0).ToolTip = "#PERCENT{P0}"
+
+            'Generate Error Chart
+            Chart2.Titles.Clear()
+
+            ' Only the first 128 codes are copied, and code 0 is zeroed, so the axis scale
+            ' reflects error codes only. For example, a maximum of 12 gives an interval of
+            ' Round(2.4) = 2.
+            Dim ExamineArray(127) As Integer
+            Array.Copy(ErrorArray, ExamineArray, 128)
+            ExamineArray(0) = 0
+
+            Chart2.Series(0).Points.Clear()
+
+            Chart2.ChartAreas(0).AxisX.Minimum = 0
+            Chart2.ChartAreas(0).AxisY.Minimum = 0
+            Chart2.ChartAreas(0).AxisY.Maximum = ExamineArray.Max
+            Chart2.ChartAreas(0).AxisY.Interval = Math.Round(ExamineArray.Max / 5, 0)
+            ' Only codes with at least one joint get a bar. Code 0 is left out.
+            For i = 1 To ErrorArray.Length - 1
+                If ErrorArray(i) <> 0 Then
+                    Chart2.Series(0).Points.AddXY(i, ErrorArray(i))
+
+                End If
+            Next
+            Chart2.Series(0).ChartType = DataVisualization.Charting.SeriesChartType.Bar
+            Chart2.ChartAreas("ChartArea1").Area3DStyle.Enable3D = True
+            Chart2.Series(0).ToolTip = My.Resources.Error0 & "#VALX" & My.Resources._Count0 & "#VAL{0}"
+            GoodWeldCountTxt.Text = ErrorArray(0).ToString
+            BadWeldCountTxt.Text = (TotalErrors - ErrorArray(0)).ToString
+        Catch ex As Exception
+
+            MessageBox.Show(ex.Message)
+
+        End Try
+
+    End Sub
+    ''' <summary>
+    ''' NumberOfJoints must be set before GenerateReport, since it sets how many joints go on each
+    ''' page.
+    ''' </summary>
+    Private Sub ThreeJointTo1PageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ThreeJointTo1PageToolStripMenuItem.Click
+        NumberOfJoints = 3
+        GenerateReport()
+
+    End Sub
+    Private Sub TwoJointsTo1PageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TwoJointsTo1PageToolStripMenuItem.Click
+        NumberOfJoints = 2
+        GenerateReport()
+    End Sub
+
+    Private Sub OneJointTo1PageToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles OneJointTo1PageToolStripMenuItem1.Click
+        NumberOfJoints = 1
+        GenerateReport()
+    End Sub
+End Class
