@@ -287,9 +287,11 @@ Partial Public Class Form1
                 Next
 
                 'Delete all the selected rows (Non matching entries)
-                For ii As Integer = DataGridView1.SelectedRows.Count - 1 To 0 Step -1
+                ' The selection is copied first, because Mono's grid drops it on each Remove.
+                Dim Marked As List(Of DataGridViewRow) = DataGridView1.SelectedRows.Cast(Of DataGridViewRow).ToList()
+                For ii As Integer = Marked.Count - 1 To 0 Step -1
 
-                    DataGridView1.Rows.Remove(DataGridView1.SelectedRows(ii))
+                    DataGridView1.Rows.Remove(Marked(ii))
                 Next ii
 
                 ' Back to single selection so the one selected row drives the detail panel.

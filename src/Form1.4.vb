@@ -37,10 +37,11 @@ Partial Public Class Form1
                 z += 1
                 DataGridView1.Enabled = True
             Next
-            ' Walk the selection from its end, because each Remove shrinks SelectedRows and would
-            ' shift the positions still to be visited.
-            For i As Integer = DataGridView1.SelectedRows.Count - 1 To 0 Step -1
-                DataGridView1.Rows.Remove(DataGridView1.SelectedRows(i))
+            ' The selection is copied first, because each Remove shrinks SelectedRows (and Mono's
+            ' grid drops it altogether).
+            Dim Marked As List(Of DataGridViewRow) = DataGridView1.SelectedRows.Cast(Of DataGridViewRow).ToList()
+            For i As Integer = Marked.Count - 1 To 0 Step -1
+                DataGridView1.Rows.Remove(Marked(i))
             Next
             DataGridView1.MultiSelect = False
             For Each col As DataGridViewColumn In DataGridView1.Columns
@@ -129,6 +130,22 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' The Undo buttons of both filters copy the backup grid that the last load filled back, then
+    ''' refresh as a load does.
+    ''' </summary>
+    Private Sub UndoFilter_Click(sender As Object, e As EventArgs) Handles UndoTxtFilter.Click, UndoDateFilter.Click
+        If DataGridView2.Rows.Count <> 0 Then
+            Copy_DGV2_To_DGV1()
+            Hilight_Errors()
+            SelectFirstVisible()
+            PopulateInfoBoxes()
+            IdentifyDates()
+            PopulateCharts()
+            AutoHidePreheatSoak()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Selects the first cell of the first visible row, and does nothing when every row is hidden.
     ''' </summary>
     Sub SelectFirstVisible()
@@ -190,10 +207,10 @@ Partial Public Class Form1
 
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' The label text is appended to the map URL as the place to look up.
-        Process.Start("https://www.google.co.uk/maps/place/" & LinkLabel1.Text)
+        Document_Open.Start("https://www.google.co.uk/maps/place/" & LinkLabel1.Text)
     End Sub
 
-    Private Sub TelreTorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TelreTorToolStripMenuItem.Click
+    Private Sub TelreTorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TelreTorToolStripMenuItem.Click, AdvanceWeldingToolStripMenuItem.Click
         Form2.Show()
 
     End Sub
@@ -201,6 +218,92 @@ Partial Public Class Form1
     Private Sub CreditsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreditsToolStripMenuItem.Click
 
         Form4.Show()
+    End Sub
+
+    Private Sub PreferencesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PreferencesToolStripMenuItem.Click
+        Form3.Show()
+    End Sub
+
+    Private Sub ErrorDescriptionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ErrorDescriptionToolStripMenuItem.Click
+        Form6.Show()
+    End Sub
+
+    Private Sub ViewSourceFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewSourceFileToolStripMenuItem.Click
+        Form5.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the grid's visible columns comma-separated: a line of their headers, then a line a
+    ''' row.
+    ''' </summary>
+    Private Sub ExportToExcelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExportToExcelToolStripMenuItem.Click
+        Try
+            If DataGridView1.Rows.Count > 0 Then
+                Dim textDialog As New SaveFileDialog
+                textDialog.Filter = My.Resources.csv_Files_csv_txt_Files_txt
+                textDialog.DefaultExt = "csv"
+                textDialog.FileName = My.Resources.ADP_Query_csv
+                If textDialog.ShowDialog() = DialogResult.OK Then
+                    Dim Columns = DataGridView1.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).ToList()
+                    Dim Lines As New List(Of String) From {String.Join(",", Columns.Select(Function(c) c.HeaderText))}
+                    For Each row As DataGridViewRow In DataGridView1.Rows
+                        Lines.Add(String.Join(",", Columns.Select(Function(c) Convert.ToString(row.Cells(c.Index).Value))))
+                    Next
+                    IO.File.WriteAllLines(textDialog.FileName, Lines)
+                    MsgBox(My.Resources.Please_save_this_file_in_Excel, MsgBoxStyle.Information)
+                    Document_Open.Start(textDialog.FileName)
+                End If
+            Else
+                MsgBox(My.Resources.No_data_to_export)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The ClickOnce update check. Only a network-deployed copy can update itself.
+    ''' </summary>
+    Private Sub UpdateApplicationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdateApplicationToolStripMenuItem.Click
+        If My.Application.IsNetworkDeployed Then
+            UpdateDeployment()
+        Else
+            MsgBox(My.Resources.Application_is_not_network_dep, MsgBoxStyle.Information)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Kept apart from the menu handler: Mono's System.Deployment lacks these types, and a method
+    ''' that names them cannot run there at all.
+    ''' </summary>
+    Private Sub UpdateDeployment()
+        Dim AD As ApplicationDeployment = ApplicationDeployment.CurrentDeployment
+        Dim info As UpdateCheckInfo
+        Try
+            info = AD.CheckForDetailedUpdate()
+        Catch dde As DeploymentDownloadException
+            MsgBox(My.Resources.The_new_version_of_the_applica & dde.Message & vbLf & vbLf & My.Resources.Please_check_your_network_conn)
+            Return
+        Catch ioe As InvalidOperationException
+            MsgBox(My.Resources.This_application_cannot_be_upd & ioe.Message)
+            Return
+        End Try
+        If Not info.UpdateAvailable Then
+            MsgBox(AD.CurrentVersion.ToString() & My.Resources._is_the_most_current_version, MsgBoxStyle.Information)
+            Return
+        End If
+        If info.IsUpdateRequired Then
+            MsgBox(My.Resources.This_application_has_detected_ & My.Resources.version_to_version & info.MinimumRequiredVersion.ToString() & My.Resources._The_application_will_now_inst, MsgBoxStyle.Information, My.Resources.Update_Available)
+        ElseIf MsgBox(My.Resources.An_update_is_available_Would_y, MsgBoxStyle.OkCancel, My.Resources.Update_Available) <> MsgBoxResult.Ok Then
+            Return
+        End If
+        Try
+            AD.Update()
+            MsgBox(My.Resources.The_application_has_been_upgra)
+            Application.Restart()
+        Catch dde As DeploymentDownloadException
+            MsgBox(My.Resources.Cannot_install_the_latest_vers & vbLf & vbLf & My.Resources.Please_check_your_network_conn)
+        End Try
     End Sub
 
     Private Sub PopulateCharts()

@@ -32,7 +32,9 @@ Partial Public Class Form1
             Dim tf As New PdfSharp.Drawing.Layout.XTextFormatter(graph)
 
             'Add background color
-            graph.DrawImage(My.Resources.Print_Doc_Background, 0, 0)
+            Dim background As New MemoryStream()
+            My.Resources.Print_Doc_Background.Save(background, Imaging.ImageFormat.Png)
+            graph.DrawImage(PdfSharp.Drawing.XImage.FromStream(background), 0, 0)
             ' The stroke is centred on the page edge, so only part of its width shows on the page.
             Dim pen As PdfSharp.Drawing.XPen = New PdfSharp.Drawing.XPen(PdfSharp.Drawing.XColors.LightGray, Math.PI)
             graph.DrawRectangle(pen, 0, 0, page.Width, page.Height)
@@ -66,14 +68,14 @@ Partial Public Class Form1
             ' The chart is rendered to PNG in memory so it can be placed on the PDF page as an
             ' image.
             Chart1.SaveImage(ms, DataVisualization.Charting.ChartImageFormat.Png)
-            Dim image1 As Image = Image.FromStream(New MemoryStream(ms.GetBuffer))
+            Dim image1 As PdfSharp.Drawing.XImage = PdfSharp.Drawing.XImage.FromStream(ms)
             ' The chart's pixel size is used directly as its size in points.
             graph.DrawImage(image1, 70, 320, Chart1.Width, Chart1.Height)
 
             'Creating Chat and Converting Into Image'
             Dim ms2 As New System.IO.MemoryStream()
             Chart2.SaveImage(ms2, DataVisualization.Charting.ChartImageFormat.Png)
-            Dim image2 As Image = Image.FromStream(New MemoryStream(ms2.GetBuffer))
+            Dim image2 As PdfSharp.Drawing.XImage = PdfSharp.Drawing.XImage.FromStream(ms2)
             ' Drawn at two-thirds size so it sits to the right of Chart1, starting at x = 300. The
             ' heading offset in ChartCenter2 relies on this scale.
             graph.DrawImage(image2, 300, 320, Chart2.Width / 1.5, Chart2.Height / 1.5)
@@ -708,7 +710,7 @@ Partial Public Class Form1
 
                 document.Save(SDefaultLocation & SFileName & ".pdf")
                 ' Opens the saved PDF with the program Windows has set for PDF files.
-                System.Diagnostics.Process.Start(SDefaultLocation & SFileName & ".pdf")
+                Document_Open.Start(SDefaultLocation & SFileName & ".pdf")
 
             Else
                 'Simple Save
@@ -725,7 +727,7 @@ Partial Public Class Form1
                 Dim Result As Short = DialogSave.ShowDialog()
                 If Result = System.Windows.Forms.DialogResult.OK Then
                     document.Save(DialogSave.FileName)
-                    System.Diagnostics.Process.Start(DialogSave.FileName)
+                    Document_Open.Start(DialogSave.FileName)
                 End If
             End If
 

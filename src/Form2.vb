@@ -7,7 +7,7 @@ Public Class Form2
     End Sub
 
     Private Sub WebsiteLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles WebsiteLink.LinkClicked
-        Process.Start("http://www.example-maker.example")
+        Document_Open.Start("http://www.example-maker.example")
     End Sub
 
     Private Sub Form2_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed

@@ -160,7 +160,7 @@ Public Class Form5
                     MsgBox(My.Resources.Please_save_this_file_in_Excel, MsgBoxStyle.Information)
 
                     ' Opens the saved file with the program Windows associates with its extension.
-                    Process.Start(textDialog.FileName)
+                    Document_Open.Start(textDialog.FileName)
                 End If
                 Cursor = Cursors.Arrow
             Else
