@@ -62,6 +62,10 @@ Public Class LoadTests
                    Assert.Empty(Open(main, corrupt))
                    Assert.Equal({"*", "2", "3"}, Column(main, 0))
 
+                   Dim csv As String = TempFile(".csv", {200, 13})
+                   RalroTix.My.MySettings.Default.FixFileErrors = False
+                   Assert.Equal({"File: " & csv & vbCrLf & "contains corrupt data"}, Open(main, csv))
+
                    Dim empty As String = Pfd(LogText({}))
                    Assert.Equal({"File: " & empty & vbCrLf & "contains no weld data"}, Open(main, empty))
                End Sub)
@@ -106,6 +110,16 @@ Public Class LoadTests
                    Assert.StartsWith("Manufacturer: E", rows(0).Cells(26).ToolTipText)
                    Assert.Equal(RalroTix.My.Resources.Elbow.Size, main.PictureBox1.BackgroundImage.Size)
                End Sub)
+    End Sub
+
+    <Fact>
+    Sub BarcodeDecodesItsFieldsAndLeavesOtherTextUnlabelled()
+        Assert.Equal("Manufacturer: Z" & vbCr & "Fitting Type: Tapping Tee" & vbCr & "Fitting Size: 125mm" & vbCr,
+                     Barcode_Decode.sendstring("_261600001250000000000000"))
+        Assert.Contains("Fitting Type: X" & vbCr, Barcode_Decode.sendstring("012400000630000000000000"))
+        For Each other As String In {"", "***", "_05190000063000000000000", "05190000063000000000000A"}
+            Assert.DoesNotContain("Manufacturer: ", Barcode_Decode.sendstring(other))
+        Next
     End Sub
 
     <Fact>

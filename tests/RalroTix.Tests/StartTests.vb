@@ -33,8 +33,10 @@ Public Class StartTests
         Ui.Run(Sub()
                    Dim main As Form1 = Fresh()
                    main.TelreTorToolStripMenuItem.PerformClick()
-                   Assert.Equal("Version: " & RalroTix.My.MyProject.Application.Info.Version.ToString(), RalroTix.My.MyProject.Forms.Form2.VersionInfo.Text)
-                   RalroTix.My.MyProject.Forms.Form2.Close()
+                   Dim about As Form2 = RalroTix.My.MyProject.Forms.Form2
+                   Assert.Equal("Version: " & RalroTix.My.MyProject.Application.Info.Version.ToString(), about.VersionInfo.Text)
+                   Assert.Equal("http://www.example-maker.example", Opened(Sub() Invoke(about, "WebsiteLink_LinkClicked", about.WebsiteLink, Nothing)))
+                   about.Close()
                    main.CreditsToolStripMenuItem.PerformClick()
                    Assert.Contains("Icons8", RalroTix.My.MyProject.Forms.Form4.RichTextBox1.Text)
                    RalroTix.My.MyProject.Forms.Form4.Close()
@@ -70,6 +72,10 @@ Public Class StartTests
                    prefs.AutoHideP_S.Checked = False
                    Assert.False(prefs.WarnMeP_S.Enabled)
                    prefs.CheckBox3.Checked = True
+                   Using dialogs As New Dialogs("/tmp")
+                       prefs.Button1.PerformClick()
+                   End Using
+                   Assert.Equal("/tmp", prefs.TextBox1.Text)
                    prefs.TextBox1.Text = ""
                    Using dialogs As New Dialogs()
                        prefs.SaveExit.PerformClick()

@@ -79,7 +79,7 @@ End Module
 
 ''' <summary>
 ''' While it lives, closes each message box the program shows, keeping its text, and answers each
-''' file dialog with FilePath (or cancels it when FilePath is Nothing).
+''' file or folder dialog with FilePath (or cancels it when FilePath is Nothing).
 ''' </summary>
 Class Dialogs
     Implements IDisposable
@@ -100,6 +100,10 @@ Class Dialogs
             ElseIf f.GetType().Name = "DialogForm" Then
                 If FilePath Is Nothing Then
                     f.DialogResult = DialogResult.Cancel
+                ElseIf TypeOf Field(f, "owner") Is FolderBrowserDialog Then
+                    Dim dialog As Object = Field(f, "owner")
+                    GetType(FolderBrowserDialog).GetField("selectedPath", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(dialog, FilePath)
+                    CType(Field(dialog, "okButton"), Button).PerformClick()
                 Else
                     Dim dialog As Object = Field(f, "owner")
                     CType(Field(dialog, "fileNameComboBox"), Control).Text = FilePath
