@@ -87,7 +87,7 @@ Public Class LoadTests
     End Sub
 
     <Fact>
-    Sub DroppedEncLogIsDecryptedAndItsBarcodeDecoded()
+    Sub EncLogDroppedOrOpenedIsDecryptedAndItsBarcodeDecoded()
         Ui.Run(Sub()
                    Dim main As Form1 = Fresh()
                    Settings()
@@ -109,6 +109,11 @@ Public Class LoadTests
                    Assert.Equal({"E", "Elbow", "63mm", "51.5 -0.12"}, {22, 23, 24, 18}.Select(Function(i) CStr(rows(0).Cells(i).Value)))
                    Assert.StartsWith("Manufacturer: E", rows(0).Cells(26).ToolTipText)
                    Assert.Equal(RalroTix.My.Resources.Elbow.Size, main.PictureBox1.BackgroundImage.Size)
+
+                   main.DataGridView1.Rows.Clear()
+                   Assert.Empty(Open(main, source))
+                   Assert.Equal({"101", "102"}, Column(main, 0))
+                   Assert.Equal("Last File Path: " & source, main.ToolStripStatusLabel1.Text)
                End Sub)
     End Sub
 
