@@ -98,14 +98,13 @@ Class Dialogs
                 Messages.Add(CStr(Field(f, "msgbox_text")))
                 f.Close()
             ElseIf f.GetType().Name = "DialogForm" Then
+                Dim dialog As Object = Field(f, "owner")
                 If FilePath Is Nothing Then
                     f.DialogResult = DialogResult.Cancel
-                ElseIf TypeOf Field(f, "owner") Is FolderBrowserDialog Then
-                    Dim dialog As Object = Field(f, "owner")
+                ElseIf TypeOf dialog Is FolderBrowserDialog Then
                     GetType(FolderBrowserDialog).GetField("selectedPath", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(dialog, FilePath)
                     CType(Field(dialog, "okButton"), Button).PerformClick()
                 Else
-                    Dim dialog As Object = Field(f, "owner")
                     CType(Field(dialog, "fileNameComboBox"), Control).Text = FilePath
                     CType(Field(dialog, "openSaveButton"), Button).PerformClick()
                 End If
