@@ -93,6 +93,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class DataPointCollection
         Inherits Collection(Of DataPoint)
 
+        Friend Event Changed As EventHandler
+
+        Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
+            MyBase.InsertItem(index, item)
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
         ''' <summary>
         ''' Adds a point with the X value and the Y values given; an array among them gives its
         ''' items.
@@ -158,7 +170,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
+        ''' <summary>
+        ''' Repaints the chart whenever the points of one of its series change.
+        ''' </summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            For Each chartSeries In Series
+                AddHandler chartSeries.Points.Changed, Sub() Invalidate()
+            Next
         End Sub
 
         Public Sub SaveImage(imageStream As Stream, format As ChartImageFormat)
