@@ -29,8 +29,8 @@ Class AES_Decrypt
         Dim isoftwareconfiguration As Integer
 
         Dim ioperatorinitials As String
-        Dim ibarcodeserialnumber As String
-        Dim ibarcodedecoded As String
+        Dim ibarcodeserialnumber As String = "***"
+        Dim ibarcodedecoded As String = ""
         Dim isystemtimes(2) As String
         Dim devicename As String
         Dim barnumber As String
@@ -290,7 +290,7 @@ Class AES_Decrypt
 
                     objRow.Cells(13).Value = IUTesterDavesmatrixindex / 1000 & " Ohms" '"fr"  index no 0 start 
 
-                ElseIf ss(0) = "t=2" Then
+                ElseIf ss(0) = "t=2" And objRow IsNot Nothing Then
 
                     For Each s2 As String In ss
 
@@ -357,12 +357,12 @@ Class AES_Decrypt
 
 
 
-                ElseIf ss(0) = "t=3" Then
+                ElseIf ss(0) = "t=3" And objRow IsNot Nothing Then
 
-                    Dim num As Integer
-                    Dim weldfail As Integer
-                    Dim fuseenergy As Integer
-                    Dim userenergy As Integer
+                    Dim num As Integer = 0
+                    Dim weldfail As Integer = 0
+                    Dim fuseenergy As Integer = 0
+                    Dim userenergy As Integer = 0
 
                     For Each s3 As String In ss
                         Select Case True
@@ -451,7 +451,7 @@ Class AES_Decrypt
 
 
                     ' add gps information
-                    If itchallenge_PVal = "1" And ilatitude <> 0 And ilongitude <> 0 And objRow.Cells(18).Value <> Nothing Then
+                    If itchallenge_PVal = "1" And ilatitude <> 0 And ilongitude <> 0 And objRow.Cells(18).Value = Nothing Then
                         Dim lat_long As String = ilatitude & " " & ilongitude
                         objRow.Cells(18).Value = lat_long
                     End If

@@ -100,6 +100,8 @@ Partial Public Class Form1
 
                 'Split into Header and Data
                 Dim stringfile As String = System.Text.Encoding.ASCII.GetString(bytes)
+                ' A file whose lines end in LF alone is read as if they ended in CR.
+                If stringfile.IndexOf(Chr(13)) < 0 Then stringfile = stringfile.Replace(vbLf, vbCr)
                 ' The header is everything before the first CR. The remainder starts just after
                 ' that CR.
                 Dim index As Integer = stringfile.IndexOf(Chr(13))

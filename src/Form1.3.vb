@@ -243,9 +243,9 @@ Partial Public Class Form1
     Private Sub Filter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Filter.Click
         Dim value As Integer
 
-        ' Both sides are evaluated, and an empty Text equals Nothing, so the filter runs when
-        ' either box has text.
-        If ComboBox1.Text <> Nothing Or TextBox1.Text <> Nothing Then
+        ' The filter runs only once a column is chosen from the list, because SelectedIndex is
+        ' the column index.
+        If ComboBox1.SelectedIndex <> -1 Then
             'Unhides hidden rows before we perform a new search
             For Each row In DataGridView1.Rows
                 row.Visible = True
@@ -265,15 +265,16 @@ Partial Public Class Form1
                 value = 0
 
                 ' With multi-select on, each Selected = True adds to the selection instead of
-                ' replacing it.
+                ' replacing it, so a row selected before the filter is unselected first.
                 DataGridView1.MultiSelect = True
+                DataGridView1.ClearSelection()
 
                 For Each Row In DataGridView1.Rows
                     ' The combo box item order must match the grid's column order, because
-                    ' SelectedIndex is used as the column index. A SelectedIndex of -1 throws
-                    ' here, and the Catch below then clears every row. An empty text box marks
-                    ' every row whose cell is not empty.
-                    If DataGridView1.Rows(value).Cells(ComboBox1.SelectedIndex).Value <> TextBox1.Text Then
+                    ' SelectedIndex is used as the column index. Cells are compared as text, so a
+                    ' null or numeric cell cannot throw. An empty text box marks every row whose
+                    ' cell is not empty.
+                    If Convert.ToString(DataGridView1.Rows(value).Cells(ComboBox1.SelectedIndex).Value) <> TextBox1.Text Then
                         DataGridView1.Rows(value).Selected = True
                     End If
                     'Update the progress bar

@@ -20,8 +20,10 @@ Partial Public Class Form1
             Next
             Dim z As Integer = 0
             ' Multi-select must be on while marking rows; with it off, selecting one row would
-            ' drop the rows already marked for removal.
+            ' drop the rows already marked for removal. A row selected before the filter is
+            ' unselected first.
             DataGridView1.MultiSelect = True
+            DataGridView1.ClearSelection()
 
             For Each row In DataGridView1.Rows
 
@@ -32,7 +34,10 @@ Partial Public Class Form1
                     DataGridView1.Rows(z).Selected = True
                 End If
 
-                ToolStripProgressBar1.Value = (100 / (DataGridView1.RowCount - 1) * z)
+                ' The guard avoids dividing by zero when the grid holds one row.
+                If DataGridView1.RowCount > 1 Then
+                    ToolStripProgressBar1.Value = (100 / (DataGridView1.RowCount - 1) * z)
+                End If
 
                 z += 1
                 DataGridView1.Enabled = True
@@ -181,23 +186,20 @@ Partial Public Class Form1
         Try
 
             ' IsDate follows the current culture. Otherwise the text is parsed as month-first or
-            ' day-first and written back to the cell as dd/MM/yyyy.
+            ' day-first, written back to the cell as dd/MM/yyyy and the parsed date goes to the
+            ' picker; text that matches neither format is left as it is.
             If IsDate(DataGridView1.Rows(0).Cells(2).Value.ToString) Then
                 DateTimePicker1.Value = DataGridView1.Rows(0).Cells(2).Value
-            Else
-
-                DateTime.TryParseExact(DataGridView1.Rows(0).Cells(2).Value.ToString, allowedFormats, DateTimeFormatInfo.InvariantInfo, DateTimeStyles.None, result)
+            ElseIf DateTime.TryParseExact(DataGridView1.Rows(0).Cells(2).Value.ToString, allowedFormats, DateTimeFormatInfo.InvariantInfo, DateTimeStyles.None, result) Then
                 DataGridView1.Rows(0).Cells(2).Value = result.ToString("dd/MM/yyyy")
-                DateTimePicker1.Value = DataGridView1.Rows(0).Cells(2).Value
+                DateTimePicker1.Value = result
             End If
 
             If IsDate(DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value.ToString) Then
                 DateTimePicker2.Value = DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value
-            Else
-
-                DateTime.TryParseExact(DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value.ToString, allowedFormats, DateTimeFormatInfo.InvariantInfo, DateTimeStyles.None, result)
+            ElseIf DateTime.TryParseExact(DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value.ToString, allowedFormats, DateTimeFormatInfo.InvariantInfo, DateTimeStyles.None, result) Then
                 DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value = result.ToString("dd/MM/yyyy")
-                DateTimePicker2.Value = DataGridView1.Rows(DataGridView1.RowCount - 1).Cells(2).Value
+                DateTimePicker2.Value = result
             End If
 
         Catch ex As Exception
@@ -355,7 +357,8 @@ Partial Public Class Form1
 
             Chart2.ChartAreas(0).AxisX.Minimum = 0
             Chart2.ChartAreas(0).AxisY.Minimum = 0
-            Chart2.ChartAreas(0).AxisY.Maximum = ExamineArray.Max
+            ' With no error codes at all the maximum stays above the minimum of zero.
+            Chart2.ChartAreas(0).AxisY.Maximum = Math.Max(ExamineArray.Max, 1)
             Chart2.ChartAreas(0).AxisY.Interval = Math.Round(ExamineArray.Max / 5, 0)
             ' Only codes with at least one joint get a bar. Code 0 is left out.
             For i = 1 To ErrorArray.Length - 1

@@ -34,7 +34,10 @@ Partial Public Class Form1
             'Add background color
             Dim background As New MemoryStream()
             My.Resources.Print_Doc_Background.Save(background, Imaging.ImageFormat.Png)
-            graph.DrawImage(PdfSharp.Drawing.XImage.FromStream(background), 0, 0)
+            Dim backgroundImage As PdfSharp.Drawing.XImage = PdfSharp.Drawing.XImage.FromStream(background)
+            graph.DrawImage(backgroundImage, 0, 0)
+            backgroundImage.Dispose()
+            background.Dispose()
             ' The stroke is centred on the page edge, so only part of its width shows on the page.
             Dim pen As PdfSharp.Drawing.XPen = New PdfSharp.Drawing.XPen(PdfSharp.Drawing.XColors.LightGray, Math.PI)
             graph.DrawRectangle(pen, 0, 0, page.Width, page.Height)
@@ -71,6 +74,8 @@ Partial Public Class Form1
             Dim image1 As PdfSharp.Drawing.XImage = PdfSharp.Drawing.XImage.FromStream(ms)
             ' The chart's pixel size is used directly as its size in points.
             graph.DrawImage(image1, 70, 320, Chart1.Width, Chart1.Height)
+            image1.Dispose()
+            ms.Dispose()
 
             'Creating Chat and Converting Into Image'
             Dim ms2 As New System.IO.MemoryStream()
@@ -79,6 +84,8 @@ Partial Public Class Form1
             ' Drawn at two-thirds size so it sits to the right of Chart1, starting at x = 300. The
             ' heading offset in ChartCenter2 relies on this scale.
             graph.DrawImage(image2, 300, 320, Chart2.Width / 1.5, Chart2.Height / 1.5)
+            image2.Dispose()
+            ms2.Dispose()
 
             font = New PdfSharp.Drawing.XFont("Verdana", 10, PdfSharp.Drawing.XFontStyle.Bold, options)
             graph.DrawString(My.Resources.Joint_Analysis, font, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(20, 485, 0, 0), PdfSharp.Drawing.XStringFormats.TopLeft)
@@ -335,12 +342,12 @@ Partial Public Class Form1
                     xk = xk + WidthK
 
                     ' Date values are printed with the current culture's short-date pattern; any
-                    ' other value type is printed with its ToString.
+                    ' other value type is printed with its ToString, and an empty cell as nothing.
                     Dim DateValue As Object = DataGridView1.Rows(irow).Cells(2).Value
                     If TypeOf DateValue Is Date Then
                         CellText = CDate(DateValue).ToString("d")
-                    ElseIf DateValue IsNot Nothing Then
-                        CellText = DateValue.ToString
+                    Else
+                        CellText = Convert.ToString(DateValue)
                     End If
                     rect1 = New PdfSharp.Drawing.XRect(xk, yk, WidthK, 25)
                     graph.DrawRectangle(PdfSharp.Drawing.XBrushes.LightGray, rect1)

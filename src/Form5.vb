@@ -19,7 +19,7 @@ Public Class Form5
             Me.RichTextBox1.SelectionColor = Color.Red
             Me.RichTextBox1.SelectionBackColor = Color.Yellow
 
-            Dim endindex As Integer = Me.txtSearch.Text.Length
+            Dim endindex As Integer = Me.txtSearch.Text.Trim().Length
 
             Me.RichTextBox1.Select(foundIndex, endindex)
 
@@ -68,7 +68,7 @@ Public Class Form5
     Private Sub Reset()
         RichTextBox1.SelectAll()
         RichTextBox1.SelectionColor = Color.Black
-        RichTextBox1.SelectionBackColor = SystemColors.Control
+        RichTextBox1.SelectionBackColor = RichTextBox1.BackColor
         RichTextBox1.DeselectAll()
         start = 0
         indexOfSearchText = 0
@@ -116,6 +116,7 @@ Public Class Form5
             End If
             Cursor = Cursors.Arrow
         Catch ex As Exception
+            Cursor = Cursors.Arrow
             MessageBox.Show(ex.Message)
         End Try
     End Sub
@@ -203,6 +204,7 @@ Public Class Form5
         TempDecoded = Replace(TempDecoded, "<CR>", vbCr)
         RichTextBox1.WordWrap = False
         RichTextBox1.Text = TempDecoded
+        Reset()
     End Sub
 
     Private Sub UndoModifyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UndoModifyToolStripMenuItem.Click

@@ -18,6 +18,8 @@ Public Class FilterTests
                    Open(main, ThreeWelds())
                    main.ComboBox1.SelectedIndex = 23
                    main.TextBox1.Text = "Elbow"
+                   ' The matching row's header was clicked before filtering.
+                   main.DataGridView1.Rows(1).Selected = True
                    main.Filter.PerformClick()
                    Assert.Equal({"2"}, Column(main, 0))
                    Assert.Equal({"0", "1"}, {main.GoodWeldCountTxt.Text, main.BadWeldCountTxt.Text})
@@ -27,7 +29,7 @@ Public Class FilterTests
     End Sub
 
     <Fact>
-    Sub TextFilterWithoutColumnEmptiesTheGrid()
+    Sub TextFilterWithoutColumnKeepsEveryRow()
         Ui.Run(Sub()
                    Dim main As Form1 = Fresh()
                    Settings()
@@ -35,9 +37,9 @@ Public Class FilterTests
                    main.TextBox1.Text = "Elbow"
                    Using dialogs As New Dialogs()
                        main.Filter.PerformClick()
-                       Assert.Single(dialogs.Messages)
+                       Assert.Empty(dialogs.Messages)
                    End Using
-                   Assert.Equal(0, main.DataGridView1.RowCount)
+                   Assert.Equal({"1", "2", "3"}, Column(main, 0))
                End Sub)
     End Sub
 
@@ -51,6 +53,7 @@ Public Class FilterTests
                    main.DateFilter.PerformClick()
                    Assert.Equal({"2", "3"}, Column(main, 0))
                    main.DateTimePicker2.Value = New Date(2024, 3, 4)
+                   main.DataGridView1.Rows(0).Selected = True
                    main.DateFilter.PerformClick()
                    Assert.Equal({"2"}, Column(main, 0))
                    main.UndoDateFilter.PerformClick()

@@ -126,6 +126,8 @@ Public Class StartTests
 
                    viewer.ModifyTABToCommaCharToolStripMenuItem.PerformClick()
                    Assert.StartsWith("Weld Number,Serial Number,", viewer.RichTextBox1.Text)
+                   viewer.btnFind.PerformClick()
+                   Assert.Equal(viewer.RichTextBox1.Text.IndexOf("SN77"), viewer.RichTextBox1.SelectionStart)
                    Dim export As String = Path.GetTempFileName() & ".csv"
                    Using dialogs As New Dialogs(export)
                        Assert.Equal(export, Opened(Sub() viewer.ExportToExcelToolStripMenuItem.PerformClick()))
