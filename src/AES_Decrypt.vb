@@ -5,19 +5,17 @@ Class AES_Decrypt
     Public Shared Sub Main(FilePath As String)
 
         Dim AES As AES = New AES()
-        AES.Mode = CipherBlockMode.CBC
-        AES.Mode = CipherBlockMode.ECB
         AES.Mode = CipherBlockMode.CTR
 
         ' create empty object
 
-        Dim itchallenge As Char
-        Dim itchallenge_PVal As Char
+        Dim icalibration As Char
+        Dim ipositionvalid As Char
 
-        Dim itbirthday As Int64
-        Dim Dbirthday_sec As Double
-        Dim dtbirthday_time As Date = New DateTime(1970, 1, 1, 0, 0, 0, 0)
-        Dim itbirthday_time As Date
+        Dim iweldnumber As Int64
+        Dim Dweldstart_sec As Double
+        Dim dtunixepoch As Date = New DateTime(1970, 1, 1, 0, 0, 0, 0)
+        Dim iweldstart_time As Date
 
         Dim ilatitude As Decimal
         Dim ilongitude As Decimal
@@ -32,15 +30,15 @@ Class AES_Decrypt
         Dim ibarcodeserialnumber As String = "***"
         Dim ibarcodedecoded As String = ""
         Dim isystemtimes(2) As String
-        Dim devicename As String
-        Dim barnumber As String
-        Dim reworkturnaround As Integer = 0
+        Dim deviceserial As String
+        Dim operatornumber As String
+        Dim expectedweldtime As Integer = 0
 
-        Dim IUTesterDavesmatrixindex As Int64
-        Dim Iuidlitotalweldtime As Int64
+        Dim ifittingresistance As Int64
+        Dim itotalweldtime As Int64
         Dim iudweldvoltageRMS As Decimal
         Dim weldvoltageset As Decimal
-        Dim idEnergy As Decimal
+        Dim iweldcurrent As Decimal
 
         Dim IURechargetemp(1) As Integer
         Dim Idrechargetemp(1) As Integer
@@ -48,8 +46,6 @@ Class AES_Decrypt
         ' Clear all row
         Form1.DataGridView1.Rows.Clear()
 
-
-        'device name
 
         Dim nRowIndex As Integer
         Dim objRow As DataGridViewRow
@@ -72,62 +68,62 @@ Class AES_Decrypt
         Splitter_Char(0) = vbLf
         Dim String_Array() = EncryptedData.Split(Splitter_Char, StringSplitOptions.None)
 
-        ' CBECTR container
-        Dim CBECTR(1023) As Byte
+        ' Cipher text buffer
+        Dim CipherBuffer(1023) As Byte
 
         Try
             ' For each string in the array
-            For Each S As String In String_Array
+            For Each EncryptedLine As String In String_Array
 
-                ' reset CBECTR container
-                For j As Integer = 0 To CBECTR.Length - 1
-                    CBECTR(j) = 0
+                ' reset the cipher text buffer
+                For j As Integer = 0 To CipherBuffer.Length - 1
+                    CipherBuffer(j) = 0
                 Next
 
                 ' decode From Base64 to byte
-                Dim encryptedBytes As Byte() = Convert.FromBase64String(S)
+                Dim encryptedBytes As Byte() = Convert.FromBase64String(EncryptedLine)
 
-                'Base64 byte array -> CBECTR byte array
-                encryptedBytes.CopyTo(CBECTR, 0)
+                'Base64 byte array -> CipherBuffer byte array
+                encryptedBytes.CopyTo(CipherBuffer, 0)
 
                 'decrypt
-                Dim DA As Byte() = AES.DecryptBytes(CBECTR, Key, IV)
-                Array.Resize(DA, encryptedBytes.Length)
+                Dim Decrypted As Byte() = AES.DecryptBytes(CipherBuffer, Key, IV)
+                Array.Resize(Decrypted, encryptedBytes.Length)
 
-                '異なる要素を配列に入れる
-                Dim ss As String() = Encoding.ASCII.GetString(DA).Split(New Char() {","c})
+                ' Split the record into its fields
+                Dim Fields As String() = Encoding.ASCII.GetString(Decrypted).Split(New Char() {","c})
 
-                If ss(0) = "t=1" Then
+                If Fields(0) = "t=1" Then
 
-                    For Each s1 As String In ss
+                    For Each s1 As String In Fields
 
                         Select Case True
                             Case s1.StartsWith("cal=")
                                 If s1.Length > 4 Then
-                                    itchallenge = s1.Substring(4, 1)
+                                    icalibration = s1.Substring(4, 1)
                                 End If
                             Case s1.StartsWith("pval=")
                                 If s1.Length > 5 Then
-                                    itchallenge_PVal = s1.Substring(5, 1)
+                                    ipositionvalid = s1.Substring(5, 1)
                                 Else
-                                    itchallenge_PVal = Nothing
+                                    ipositionvalid = Nothing
                                 End If
                             Case s1.StartsWith("wn=")
                                 If s1.Length > 3 Then
-                                    itbirthday = Convert.ToInt64(s1.Substring(3))
+                                    iweldnumber = Convert.ToInt64(s1.Substring(3))
                                 Else
-                                    itbirthday = Nothing
+                                    iweldnumber = Nothing
                                 End If
                             Case s1.StartsWith("wst=")
                                 If s1.Length > 4 Then
-                                    Dbirthday_sec = Convert.ToDouble(s1.Substring(4))
-                                    itbirthday_time = dtbirthday_time.AddSeconds(Dbirthday_sec)
+                                    Dweldstart_sec = Convert.ToDouble(s1.Substring(4))
+                                    iweldstart_time = dtunixepoch.AddSeconds(Dweldstart_sec)
                                 Else
-                                    itbirthday_time = Nothing
+                                    iweldstart_time = Nothing
                                 End If
 
                             Case s1.StartsWith("lat=")
-                                If s1.Length > 4 And s1.Length <= 14 And itchallenge_PVal <> "0" Then
+                                If s1.Length > 4 And s1.Length <= 14 And ipositionvalid <> "0" Then
                                     Try
                                         ilatitude = Convert.ToDecimal(s1.Substring(4))
                                     Catch
@@ -137,7 +133,7 @@ Class AES_Decrypt
                                     ilatitude = 0
                                 End If
                             Case s1.StartsWith("lon=")
-                                If s1.Length > 4 And s1.Length <= 14 And itchallenge_PVal <> "0" Then
+                                If s1.Length > 4 And s1.Length <= 14 And ipositionvalid <> "0" Then
                                     Try
                                         ilongitude = Convert.ToDecimal(s1.Substring(4))
                                     Catch
@@ -193,18 +189,16 @@ Class AES_Decrypt
                                 End If
                             Case s1.StartsWith("ser=")
                                 If s1.Length > 4 Then
-                                    devicename = s1.Substring(4)
+                                    deviceserial = s1.Substring(4)
                                 Else
-                                    devicename = Nothing
+                                    deviceserial = Nothing
                                 End If
 
                             Case s1.StartsWith("bn=")
                                 If s1.Length > 3 Then
-                                    'barnumber
-                                    barnumber = s1.Substring(3)
+                                    operatornumber = s1.Substring(3)
                                 Else
-                                    'barnumber
-                                    barnumber = Nothing
+                                    operatornumber = Nothing
                                 End If
 
                             Case s1.StartsWith("org=")
@@ -216,21 +210,21 @@ Class AES_Decrypt
 
                             Case s1.StartsWith("rwt=")
                                 If s1.Length > 4 Then
-                                    reworkturnaround = Convert.ToInt32(s1.Substring(4))
+                                    expectedweldtime = Convert.ToInt32(s1.Substring(4))
                                 Else
-                                    reworkturnaround = 0
+                                    expectedweldtime = 0
                                 End If
 
                             Case s1.StartsWith("rwv=")
                                 If s1.Length > 4 Then
-                                    Dim magicwandvoltage = Convert.ToDecimal(s1.Substring(4)) / 10
+                                    Dim expectedweldvoltage = Convert.ToDecimal(s1.Substring(4)) / 10
                                 End If
 
                             Case s1.StartsWith("fr=")
                                 If s1.Length > 3 Then
-                                    IUTesterDavesmatrixindex = Convert.ToInt64(s1.Substring(3))
+                                    ifittingresistance = Convert.ToInt64(s1.Substring(3))
                                 Else
-                                    IUTesterDavesmatrixindex = 0
+                                    ifittingresistance = 0
                                 End If
 
                         End Select
@@ -243,23 +237,23 @@ Class AES_Decrypt
                     objRow = Form1.DataGridView1.Rows(nRowIndex)
 
                     '' Set Value
-                    objRow.Cells(0).Value = itbirthday
+                    objRow.Cells(0).Value = iweldnumber
 
                     '' Set Value
                     objRow.Cells(2).ValueType = GetType(System.DateTime)
-                    objRow.Cells(2).Value = itbirthday_time '' date field
+                    objRow.Cells(2).Value = iweldstart_time '' date field
 
                     objRow.Cells(2).Style.Format = "d"
 
                     ' set format by setting
                     If My.Settings.TimeFormat = False Then
-                        objRow.Cells(3).Value = itbirthday_time.ToString("hh:mm tt")
+                        objRow.Cells(3).Value = iweldstart_time.ToString("hh:mm tt")
                     Else
-                        objRow.Cells(3).Value = itbirthday_time.ToString("HH:mm")
+                        objRow.Cells(3).Value = iweldstart_time.ToString("HH:mm")
                     End If
 
                     ' 2020 April 28 / Test OK
-                    If itchallenge_PVal <> "0" And ilatitude <> 0 And ilongitude <> 0 Then
+                    If ipositionvalid <> "0" And ilatitude <> 0 And ilongitude <> 0 Then
 
                         Dim lat_long As String = ilatitude & " " & ilongitude
                         objRow.Cells(18).Value = lat_long
@@ -272,7 +266,7 @@ Class AES_Decrypt
                     objRow.Cells(26).Value = ibarcodeserialnumber ' "***"
 
                     ' decode barocde
-                    ibarcodedecoded = Barcode_Decode.sendstring(ibarcodeserialnumber.ToString())
+                    ibarcodedecoded = Barcode_Decode.sendstring(ibarcodeserialnumber)
                     objRow.Cells(26).ToolTipText = ibarcodedecoded
 
 
@@ -280,19 +274,19 @@ Class AES_Decrypt
                     objRow.Cells(28).Value = isystemtimes(1) 'System time 2 current time
                     objRow.Cells(29).Value = isystemtimes(2) 'System time 3 current time
 
-                    objRow.Cells(1).Value = devicename '"ser"
+                    objRow.Cells(1).Value = deviceserial '"ser"
 
                     '' Only Check
-                    objRow.Cells(17).Value = barnumber  '"bn"
+                    objRow.Cells(17).Value = operatornumber  '"bn"
 
 
-                    objRow.Cells(9).Value = reworkturnaround & "s"
+                    objRow.Cells(9).Value = expectedweldtime & "s"
 
-                    objRow.Cells(13).Value = IUTesterDavesmatrixindex / 1000 & " Ohms" '"fr"  index no 0 start 
+                    objRow.Cells(13).Value = ifittingresistance / 1000 & " Ohms" '"fr"  index no 0 start 
 
-                ElseIf ss(0) = "t=2" And objRow IsNot Nothing Then
+                ElseIf Fields(0) = "t=2" And objRow IsNot Nothing Then
 
-                    For Each s2 As String In ss
+                    For Each s2 As String In Fields
 
                         Select Case True
                             Case s2.StartsWith("iv=")
@@ -301,9 +295,9 @@ Class AES_Decrypt
                                 End If
                             Case s2.StartsWith("to=")
                                 If s2.Length > 3 Then
-                                    Iuidlitotalweldtime = Convert.ToInt64(s2.Substring(3))
+                                    itotalweldtime = Convert.ToInt64(s2.Substring(3))
                                 Else
-                                    Iuidlitotalweldtime = 0
+                                    itotalweldtime = 0
                                 End If
                             Case s2.StartsWith("wv=")
                                 If s2.Length > 3 Then
@@ -313,9 +307,9 @@ Class AES_Decrypt
                                 End If
                             Case s2.StartsWith("wc=")
                                 If s2.Length > 3 Then
-                                    idEnergy = Convert.ToDecimal(s2.Substring(3)) / 10
+                                    iweldcurrent = Convert.ToDecimal(s2.Substring(3)) / 10
                                 Else
-                                    idEnergy = Nothing
+                                    iweldcurrent = Nothing
                                 End If
                             Case s2.StartsWith("dp=")
                                 If s2.Length > 3 Then
@@ -351,26 +345,26 @@ Class AES_Decrypt
                     Next
                     ' 2020 March 30 
                     ' can't wait time if cell is nothing 
-                    objRow.Cells(10).Value = (Iuidlitotalweldtime / 1000).ToString("F0") & "s" 'total weld time
+                    objRow.Cells(10).Value = (itotalweldtime / 1000).ToString("F0") & "s" 'total weld time
                     objRow.Cells(12).Value = weldvoltageset & " Volts"
 
 
 
 
-                ElseIf ss(0) = "t=3" And objRow IsNot Nothing Then
+                ElseIf Fields(0) = "t=3" And objRow IsNot Nothing Then
 
-                    Dim num As Integer = 0
-                    Dim weldfail As Integer = 0
+                    Dim errorcode As Integer = 0
+                    Dim cooltime As Integer = 0
                     Dim fuseenergy As Integer = 0
-                    Dim userenergy As Integer = 0
+                    Dim actualweldtime As Integer = 0
 
-                    For Each s3 As String In ss
+                    For Each s3 As String In Fields
                         Select Case True
                             Case s3.StartsWith("s=")
                                 If s3.Length > 2 Then
-                                    num = Convert.ToInt32(s3.Substring(2))
+                                    errorcode = Convert.ToInt32(s3.Substring(2))
                                 Else
-                                    num = 0
+                                    errorcode = 0
                                 End If
                             Case s3.StartsWith("ndp=")
                                 If s3.Length > 4 Then
@@ -391,21 +385,21 @@ Class AES_Decrypt
                                 End If
                             Case s3.StartsWith("awt=")
                                 If s3.Length > 4 Then
-                                    userenergy = Convert.ToInt32(s3.Substring(4))
+                                    actualweldtime = Convert.ToInt32(s3.Substring(4))
                                 Else
-                                    userenergy = 0
+                                    actualweldtime = 0
                                 End If
                             Case s3.StartsWith("ct=")
                                 If s3.Length > 3 Then
-                                    weldfail = Convert.ToInt32(s3.Substring(3))
+                                    cooltime = Convert.ToInt32(s3.Substring(3))
                                 Else
-                                    weldfail = 0
+                                    cooltime = 0
                                 End If
                             Case s3.StartsWith("pval=")
                                 If s3.Length > 5 Then
-                                    itchallenge_PVal = s3.Substring(5, 1)
+                                    ipositionvalid = s3.Substring(5, 1)
                                 Else
-                                    itchallenge_PVal = Nothing
+                                    ipositionvalid = Nothing
                                 End If
 
 
@@ -433,25 +427,25 @@ Class AES_Decrypt
                         End Select
                     Next
 
-                    objRow.Cells(4).Value = num
+                    objRow.Cells(4).Value = errorcode
 
                     If fuseenergy = 0 Then
-                        objRow.Cells(15).Value = idEnergy & " Amps"
+                        objRow.Cells(15).Value = iweldcurrent & " Amps"
                     Else
                         objRow.Cells(15).Value = fuseenergy & " Joules"
                     End If
 
-                    If weldfail > 0 Then
-                        objRow.Cells(11).Value = weldfail & "s"
+                    If cooltime > 0 Then
+                        objRow.Cells(11).Value = cooltime & "s"
                     End If
 
-                    If userenergy > 0 Then
-                        objRow.Cells(10).Value = userenergy & "s"
+                    If actualweldtime > 0 Then
+                        objRow.Cells(10).Value = actualweldtime & "s"
                     End If
 
 
                     ' add gps information
-                    If itchallenge_PVal = "1" And ilatitude <> 0 And ilongitude <> 0 And objRow.Cells(18).Value = Nothing Then
+                    If ipositionvalid = "1" And ilatitude <> 0 And ilongitude <> 0 And objRow.Cells(18).Value = Nothing Then
                         Dim lat_long As String = ilatitude & " " & ilongitude
                         objRow.Cells(18).Value = lat_long
                     End If
@@ -464,7 +458,7 @@ Class AES_Decrypt
                 '' Fitting type
                 '' Fitting Size
 
-                Form1.ToolStripProgressBar1.Value += S.Length
+                Form1.ToolStripProgressBar1.Value += EncryptedLine.Length
 
                 If ibarcodedecoded.IndexOf("Manufacturer: ") >= 0 Then
 

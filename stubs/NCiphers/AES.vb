@@ -3,8 +3,6 @@
 Namespace NCiphers.Ciphers
 
     Public Enum CipherBlockMode
-        CBC
-        ECB
         CTR
     End Enum
 
@@ -13,22 +11,13 @@ Namespace NCiphers.Ciphers
         Public Property Mode As CipherBlockMode
 
         ''' <summary>
-        ''' Decrypts data in the mode last set. CTR XORs the data with the encryption of the IV
-        ''' taken as a 128-bit big-endian counter, one more for each 16-byte block; CBC and ECB use
-        ''' no padding.
+        ''' Decrypts data in CTR mode: XORs the data with the encryption of the IV taken as a
+        ''' 128-bit big-endian counter, one more for each 16-byte block.
         ''' </summary>
         Public Function DecryptBytes(data As Byte(), key As Byte(), iv As Byte()) As Byte()
             Using cipher As Global.System.Security.Cryptography.Aes = Global.System.Security.Cryptography.Aes.Create()
                 cipher.Key = key
                 cipher.Padding = PaddingMode.None
-                If Mode <> CipherBlockMode.CTR Then
-                    cipher.Mode = If(Mode = CipherBlockMode.CBC, CipherMode.CBC, CipherMode.ECB)
-                    cipher.IV = iv
-                    Using decryptor As ICryptoTransform = cipher.CreateDecryptor()
-                        Return decryptor.TransformFinalBlock(data, 0, data.Length)
-                    End Using
-                End If
-
                 cipher.Mode = CipherMode.ECB
                 Dim counter As Byte() = CType(iv.Clone(), Byte())
                 Dim keyStream(15) As Byte
