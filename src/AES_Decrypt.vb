@@ -266,7 +266,7 @@ Class AES_Decrypt
                     objRow.Cells(26).Value = ibarcodeserialnumber ' "***"
 
                     ' decode barocde
-                    ibarcodedecoded = Barcode_Decode.sendstring(ibarcodeserialnumber)
+                    ibarcodedecoded = Barcode_Decode.Decode(ibarcodeserialnumber)
                     objRow.Cells(26).ToolTipText = ibarcodedecoded
 
 

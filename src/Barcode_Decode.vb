@@ -10,7 +10,7 @@ Public Class Barcode_Decode
     ''' AES_Decrypt puts before the code is dropped first. Any other text gives one line without
     ''' those labels.
     ''' </summary>
-    Public Shared Function sendstring(ByVal barcode As String) As String
+    Public Shared Function Decode(ByVal barcode As String) As String
         Dim code As String = barcode
         If code.StartsWith("_") Then code = code.Substring(1)
         If code.Length <> 24 OrElse Not code.All(AddressOf Char.IsDigit) Then

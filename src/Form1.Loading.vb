@@ -299,7 +299,7 @@ Partial Public Class Form1
                         ToolStripProgressBar1.Value = (100 / NumWelds) * i
 
                         'Barcode decode start
-                        Dim firstdecodedbarcode As String = Barcode_Decode.sendstring(DataGridView1.Rows(i).Cells(26).Value.ToString)
+                        Dim firstdecodedbarcode As String = Barcode_Decode.Decode(DataGridView1.Rows(i).Cells(26).Value.ToString)
                         DataGridView1.Rows(i).Cells(26).ToolTipText = firstdecodedbarcode
                     Next
 

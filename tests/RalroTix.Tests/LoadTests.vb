@@ -120,10 +120,10 @@ Public Class LoadTests
     <Fact>
     Sub BarcodeDecodesItsFieldsAndLeavesOtherTextUnlabelled()
         Assert.Equal("Manufacturer: Z" & vbCr & "Fitting Type: Tapping Tee" & vbCr & "Fitting Size: 125mm" & vbCr,
-                     Barcode_Decode.sendstring("_261600001250000000000000"))
-        Assert.Contains("Fitting Type: X" & vbCr, Barcode_Decode.sendstring("012400000630000000000000"))
+                     Barcode_Decode.Decode("_261600001250000000000000"))
+        Assert.Contains("Fitting Type: X" & vbCr, Barcode_Decode.Decode("012400000630000000000000"))
         For Each other As String In {"", "***", "_05190000063000000000000", "05190000063000000000000A"}
-            Assert.DoesNotContain("Manufacturer: ", Barcode_Decode.sendstring(other))
+            Assert.DoesNotContain("Manufacturer: ", Barcode_Decode.Decode(other))
         Next
     End Sub
 
