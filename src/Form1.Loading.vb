@@ -101,10 +101,10 @@ Partial Public Class Form1
                 'Split into Header and Data
                 Dim stringfile As String = System.Text.Encoding.ASCII.GetString(bytes)
                 ' A file whose lines end in LF alone is read as if they ended in CR.
-                If stringfile.IndexOf(Chr(13)) < 0 Then stringfile = stringfile.Replace(vbLf, vbCr)
+                If stringfile.IndexOf(vbCr) < 0 Then stringfile = stringfile.Replace(vbLf, vbCr)
                 ' The header is everything before the first CR. The remainder starts just after
                 ' that CR.
-                Dim index As Integer = stringfile.IndexOf(Chr(13))
+                Dim index As Integer = stringfile.IndexOf(vbCr)
                 Dim fileremainder As String = stringfile.Remove(0, index + 1)
                 Dim fileheader As String = stringfile.Substring(0, index)
 
@@ -112,7 +112,7 @@ Partial Public Class Form1
                 If fileremainder.Length > 0 Then
 
                     'Check for Options within File
-                    Dim ExpectedPreheatfalg As Boolean
+                    Dim ExpectedPreheatflag As Boolean
                     Dim ActualPreheatflag As Boolean
                     Dim ExpectedSoakflag As Boolean
                     Dim ActualSoakflag As Boolean
@@ -130,7 +130,7 @@ Partial Public Class Form1
                     ' Each flag is True when its column label is missing. A True flag means an
                     ' empty placeholder field is inserted into every weld line. The label search
                     ' covers the whole file, not just the header.
-                    If stringfile.IndexOf(vbTab & "Expected Preheat" & vbTab) > 0 Then ExpectedPreheatfalg = False Else ExpectedPreheatfalg = True
+                    If stringfile.IndexOf(vbTab & "Expected Preheat" & vbTab) > 0 Then ExpectedPreheatflag = False Else ExpectedPreheatflag = True
                     If stringfile.IndexOf(vbTab & "Actual Preheat" & vbTab) > 0 Then ActualPreheatflag = False Else ActualPreheatflag = True
                     If stringfile.IndexOf(vbTab & "Expected Soak" & vbTab) > 0 Then ExpectedSoakflag = False Else ExpectedSoakflag = True
                     If stringfile.IndexOf(vbTab & "Actual Soak" & vbTab) > 0 Then ActualSoakflag = False Else ActualSoakflag = True
@@ -161,10 +161,10 @@ Partial Public Class Form1
                     If fileheader.IndexOf(" 3" & vbTab) > 0 Then PowerLevel3flag = False Else PowerLevel3flag = True
 
                     'Count the welds included in file
-                    Dim stringwithnolf As String = Replace(fileremainder, vbCr, "")
+                    Dim stringwithnocr As String = Replace(fileremainder, vbCr, "")
                     ' NumWelds is the number of CR characters left after the header. Each weld
                     ' line must end in CR, so trailing text with no CR is never read.
-                    Dim NumWelds As Integer = fileremainder.Length - stringwithnolf.Length
+                    Dim NumWelds As Integer = fileremainder.Length - stringwithnocr.Length
                     Dim index2 As Integer = 0
                     Dim weldX As String = ""
 
@@ -173,109 +173,92 @@ Partial Public Class Form1
                         StatusStrip1.Update()
 
                         'get next line
-                        index2 = fileremainder.IndexOf(Chr(13)) + 1
+                        index2 = fileremainder.IndexOf(vbCr) + 1
                         weldX = fileremainder.Substring(0, index2)
 
                         'Preheat Expected
-                        If ExpectedPreheatfalg = True Then
-                            Dim index3 As Integer = GetNthIndexStringFunc(weldX, vbTab, 5)
-                            weldX = weldX.Insert(index3, vbTab)
+                        If ExpectedPreheatflag = True Then
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 5), vbTab)
                         End If
 
                         ' Preheat Actual
                         If ActualPreheatflag = True Then
-                            Dim index4 As Integer = GetNthIndexStringFunc(weldX, vbTab, 6)
-                            weldX = weldX.Insert(index4, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 6), vbTab)
                         End If
 
                         'Soak Expected
                         If ExpectedSoakflag = True Then
-                            Dim index5 As Integer = GetNthIndexStringFunc(weldX, vbTab, 7)
-                            weldX = weldX.Insert(index5, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 7), vbTab)
                         End If
 
                         'Soak Actual
                         If ActualSoakflag = True Then
-                            Dim index6 As Integer = GetNthIndexStringFunc(weldX, vbTab, 8)
-                            weldX = weldX.Insert(index6, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 8), vbTab)
                         End If
 
                         'Cool Time
                         If CoolTimeflag = True Then
-                            Dim index7 As Integer = GetNthIndexStringFunc(weldX, vbTab, 11)
-                            weldX = weldX.Insert(index7, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 11), vbTab)
                         End If
 
                         'Preheat Energy
                         If PreheatEnergyflag = True Then
-                            Dim index8 As Integer = GetNthIndexStringFunc(weldX, vbTab, 14)
-                            weldX = weldX.Insert(index8, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 14), vbTab)
                         End If
 
                         'Operator Number
                         If OperatorNumberflag = True Then
-                            Dim index9 As Integer = GetNthIndexStringFunc(weldX, vbTab, 17)
-                            weldX = weldX.Insert(index9, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 17), vbTab)
                         End If
 
                         'Job Reference
                         If JobReferenceflag = True Then
-                            Dim index10 As Integer = GetNthIndexStringFunc(weldX, vbTab, 19)
-                            weldX = weldX.Insert(index10, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 19), vbTab)
                         End If
 
                         'Pipe Scraped
                         If PipeScrapedflag = True Then
-                            Dim index11 As Integer = GetNthIndexStringFunc(weldX, vbTab, 20)
-                            weldX = weldX.Insert(index11, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 20), vbTab)
                         End If
 
                         'Pipe Clamped
                         If PipeClampedflag = True Then
-                            Dim index12 As Integer = GetNthIndexStringFunc(weldX, vbTab, 21)
-                            weldX = weldX.Insert(index12, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 21), vbTab)
                         End If
 
                         'Fitting Type
                         If FittingTypeflag = True Then
-                            Dim index13 As Integer = GetNthIndexStringFunc(weldX, vbTab, 23)
-                            weldX = weldX.Insert(index13, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 23), vbTab)
                         End If
 
                         'Fitting Diameter
                         If FittingDiameterflag = True Then
-                            Dim index14 As Integer = GetNthIndexStringFunc(weldX, vbTab, 24)
-                            weldX = weldX.Insert(index14, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 24), vbTab)
                         End If
 
                         'Ambient Temperature
                         If AmbientTemperatureflag = True Then
-                            Dim index15 As Integer = GetNthIndexStringFunc(weldX, vbTab, 25)
-                            weldX = weldX.Insert(index15, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 25), vbTab)
                         End If
 
                         'Welding Barcode
                         If WeldingBarcodeflag = True Then
-                            Dim index16 As Integer = GetNthIndexStringFunc(weldX, vbTab, 26)
-                            weldX = weldX.Insert(index16, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 26), vbTab)
                         End If
 
                         'Power Level 1
                         If PowerLevel1flag = True Then
-                            Dim index17 As Integer = GetNthIndexStringFunc(weldX, vbTab, 27)
-                            weldX = weldX.Insert(index17, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 27), vbTab)
                         End If
 
                         'Power Level 2
                         If PowerLevel2flag = True Then
-                            Dim index18 As Integer = GetNthIndexStringFunc(weldX, vbTab, 28)
-                            weldX = weldX.Insert(index18, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 28), vbTab)
                         End If
 
                         'Power Level 3
                         If PowerLevel3flag = True Then
-                            Dim index19 As Integer = GetNthIndexStringFunc(weldX, vbTab, 29)
-                            weldX = weldX.Insert(index19, vbTab)
+                            weldX = weldX.Insert(GetNthIndexStringFunc(weldX, vbTab, 29), vbTab)
                         End If
 
                         'Add the Weld Line To the Table
@@ -299,8 +282,7 @@ Partial Public Class Form1
                         ToolStripProgressBar1.Value = (100 / NumWelds) * i
 
                         'Barcode decode start
-                        Dim firstdecodedbarcode As String = Barcode_Decode.Decode(DataGridView1.Rows(i).Cells(26).Value.ToString)
-                        DataGridView1.Rows(i).Cells(26).ToolTipText = firstdecodedbarcode
+                        DataGridView1.Rows(i).Cells(26).ToolTipText = Barcode_Decode.Decode(DataGridView1.Rows(i).Cells(26).Value.ToString)
                     Next
 
                     ' The last-file fields are set only after a .pfd or .csv loads with weld data.
@@ -322,10 +304,10 @@ Partial Public Class Form1
                     Copy_DGV1_To_DGV2()
                     AutoHidePreheatSoak()
                 Else
-                    MsgBox(My.Resources.File & OpenNewFileName & vbNewLine & My.Resources.Contains_no_weld_data, 64)
+                    MsgBox(My.Resources.File & OpenNewFileName & vbNewLine & My.Resources.Contains_no_weld_data, MsgBoxStyle.Information)
                 End If
             Else
-                MsgBox(My.Resources.File & OpenNewFileName & vbNewLine & My.Resources.Contains_corrupt_data, 64)
+                MsgBox(My.Resources.File & OpenNewFileName & vbNewLine & My.Resources.Contains_corrupt_data, MsgBoxStyle.Information)
             End If
 
         Catch ex As Exception
