@@ -9,24 +9,24 @@ Partial Public Class Form1
     Private Sub PopulateInfoBoxes()
         Try
 
-            Dim FittingType As String
+            Dim FittingTypeValue As String
             ' Under VB string comparison a null and an empty cell both equal Nothing, so either
             ' one shows the no-image picture.
-            FittingType = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(23).Value
-            If FittingType = Nothing Then
+            FittingTypeValue = DataGridView1.CurrentRow.Cells(23).Value
+            If FittingTypeValue = Nothing Then
                 PictureBox1.BackgroundImage = My.Resources.No_Image
-            ElseIf FittingType = "Coupler" Or FittingType = "Monofiliar Coupler" Then
+            ElseIf FittingTypeValue = "Coupler" Or FittingTypeValue = "Monofiliar Coupler" Then
                 PictureBox1.BackgroundImage = My.Resources.Coupler
-            ElseIf FittingType = "Socket" Or FittingType = "Single Socket" Then
+            ElseIf FittingTypeValue = "Socket" Or FittingTypeValue = "Single Socket" Then
                 ' Sockets have no picture of their own and share the coupler image.
                 PictureBox1.BackgroundImage = My.Resources.Coupler
-            ElseIf FittingType = "Saddle" Or FittingType = "Tapping Tee" Or FittingType = "Tapping tee or Saddle" Or FittingType = "(TWD) Tapping Tee" Then
+            ElseIf FittingTypeValue = "Saddle" Or FittingTypeValue = "Tapping Tee" Or FittingTypeValue = "Tapping tee or Saddle" Or FittingTypeValue = "(TWD) Tapping Tee" Then
                 PictureBox1.BackgroundImage = My.Resources.Saddle
-            ElseIf FittingType = "Reducer" Then
+            ElseIf FittingTypeValue = "Reducer" Then
                 PictureBox1.BackgroundImage = My.Resources.Reducer
-            ElseIf FittingType = "Elbow" Then
+            ElseIf FittingTypeValue = "Elbow" Then
                 PictureBox1.BackgroundImage = My.Resources.Elbow
-            ElseIf FittingType = "Tee" Then
+            ElseIf FittingTypeValue = "Tee" Then
                 PictureBox1.BackgroundImage = My.Resources.Tee
             Else
                 PictureBox1.BackgroundImage = My.Resources.No_Image
@@ -34,175 +34,175 @@ Partial Public Class Form1
 
             ' The label shows the raw fitting type even when the picture fell back to no-image, so
             ' unknown types stay readable.
-            FittingTypeTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(23).Value
+            FittingTypeTxt.Text = DataGridView1.CurrentRow.Cells(23).Value
 
-            FittingDiameterTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(24).Value
-            ExpectedTimeTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(9).Value
-            FittingResistanceTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(13).Value
-            FittingManuTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(22).Value
-            WeldingBarcodeTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(26).Value
-            WeldNumberTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(0).Value
-            WeldDateTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(2).Value
-            WeldTimeTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(3).Value
-            AmbTempTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(25).Value
-            ActualTimeTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(10).Value
-            CoolTimeTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(11).Value
-            SetVoltageTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(12).Value
-            WeldEnergyTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(15).Value
-            PipeScrapedTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(20).Value
-            PipeClampedTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(21).Value
-            OpNameTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(16).Value
-            OpNumberTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(17).Value
-            Dim myobj As Object = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(18).Value
+            FittingDiameterTxt.Text = DataGridView1.CurrentRow.Cells(24).Value
+            ExpectedTimeTxt.Text = DataGridView1.CurrentRow.Cells(9).Value
+            FittingResistanceTxt.Text = DataGridView1.CurrentRow.Cells(13).Value
+            FittingManuTxt.Text = DataGridView1.CurrentRow.Cells(22).Value
+            WeldingBarcodeTxt.Text = DataGridView1.CurrentRow.Cells(26).Value
+            WeldNumberTxt.Text = DataGridView1.CurrentRow.Cells(0).Value
+            WeldDateTxt.Text = DataGridView1.CurrentRow.Cells(2).Value
+            WeldTimeTxt.Text = DataGridView1.CurrentRow.Cells(3).Value
+            AmbTempTxt.Text = DataGridView1.CurrentRow.Cells(25).Value
+            ActualTimeTxt.Text = DataGridView1.CurrentRow.Cells(10).Value
+            CoolTimeTxt.Text = DataGridView1.CurrentRow.Cells(11).Value
+            SetVoltageTxt.Text = DataGridView1.CurrentRow.Cells(12).Value
+            WeldEnergyTxt.Text = DataGridView1.CurrentRow.Cells(15).Value
+            PipeScrapedTxt.Text = DataGridView1.CurrentRow.Cells(20).Value
+            PipeClampedTxt.Text = DataGridView1.CurrentRow.Cells(21).Value
+            OpNameTxt.Text = DataGridView1.CurrentRow.Cells(16).Value
+            OpNumberTxt.Text = DataGridView1.CurrentRow.Cells(17).Value
+            Dim LocationValue As Object = DataGridView1.CurrentRow.Cells(18).Value
             ' OrElse keeps ToString from being called on a null cell. "***" is the placeholder for
             ' no value and leaves the link disabled.
-            If myobj Is Nothing OrElse myobj.ToString() = "***" Then
+            If LocationValue Is Nothing OrElse LocationValue.ToString() = "***" Then
                 LinkLabel1.Text = "***"
                 LinkLabel1.Enabled = False
             Else
-                LinkLabel1.Text = myobj.ToString()
+                LinkLabel1.Text = LocationValue.ToString()
                 LinkLabel1.Enabled = True
             End If
 
 
-            JobReferenceTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(19).Value
-            SerialNoTxt.Text = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(1).Value
+            JobReferenceTxt.Text = DataGridView1.CurrentRow.Cells(19).Value
+            SerialNoTxt.Text = DataGridView1.CurrentRow.Cells(1).Value
 
-            Dim NoError As String
-            NoError = DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells(4).Value
-            ErrorCodeTxt.Text = NoError
+            Dim ErrorCodeValue As String
+            ErrorCodeValue = DataGridView1.CurrentRow.Cells(4).Value
+            ErrorCodeTxt.Text = ErrorCodeValue
             ' Error codes are matched as exact strings, so a value such as "07" or " 7" falls
             ' through to Error_Undefined. Null and empty cells both take this first branch.
-            If NoError = Nothing Then
+            If ErrorCodeValue = Nothing Then
                 ErrorDesc.Text = My.Resources.No_error_recorded
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "0" Then
+            ElseIf ErrorCodeValue = "0" Then
                 ErrorDesc.Text = My.Resources.Weld_Ok
                 PictureBox2.BackgroundImage = My.Resources.OK_TICK
-            ElseIf NoError = "1" Then
+            ElseIf ErrorCodeValue = "1" Then
                 ErrorDesc.Text = My.Resources.Stuck_button_on_start_up
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "2" Then
+            ElseIf ErrorCodeValue = "2" Then
                 ErrorDesc.Text = My.Resources.Output_fault_before_weld_start
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "3" Then
+            ElseIf ErrorCodeValue = "3" Then
                 ErrorDesc.Text = My.Resources.Toroid_thermal_switch_tripped
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "4" Then
+            ElseIf ErrorCodeValue = "4" Then
                 ErrorDesc.Text = My.Resources.No_calibration
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "5" Then
+            ElseIf ErrorCodeValue = "5" Then
                 ErrorDesc.Text = My.Resources.Case_temperature_sensor_failt_
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "6" Then
+            ElseIf ErrorCodeValue = "6" Then
                 ErrorDesc.Text = My.Resources.Case_temperature_out_of_limits
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "7" Then
+            ElseIf ErrorCodeValue = "7" Then
                 ErrorDesc.Text = My.Resources.Ambient_temperature_less_than_
                 PictureBox2.BackgroundImage = My.Resources.Cold
-            ElseIf NoError = "8" Then
+            ElseIf ErrorCodeValue = "8" Then
                 ErrorDesc.Text = My.Resources.Ambient_temperature_more_than_
                 PictureBox2.BackgroundImage = My.Resources.Hot
-            ElseIf NoError = "10" Then
+            ElseIf ErrorCodeValue = "10" Then
                 ErrorDesc.Text = My.Resources.Low_supply_frequency_40Hz
                 PictureBox2.BackgroundImage = My.Resources.Low_High_Frequency
-            ElseIf NoError = "11" Then
+            ElseIf ErrorCodeValue = "11" Then
                 ErrorDesc.Text = My.Resources.High_supply_frequency_70Hz
                 PictureBox2.BackgroundImage = My.Resources.Low_High_Frequency
-            ElseIf NoError = "12" Then
+            ElseIf ErrorCodeValue = "12" Then
                 ErrorDesc.Text = My.Resources.High_supply_voltage_140V
                 PictureBox2.BackgroundImage = My.Resources.Low_High_Frequency
-            ElseIf NoError = "13" Then
+            ElseIf ErrorCodeValue = "13" Then
                 ErrorDesc.Text = My.Resources.Low_supply_voltage_95V
                 PictureBox2.BackgroundImage = My.Resources.Low_High_Frequency
-            ElseIf NoError = "14" Then
+            ElseIf ErrorCodeValue = "14" Then
                 ErrorDesc.Text = My.Resources.Relay_failed_to_latch_on_weld_
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "19" Then
+            ElseIf ErrorCodeValue = "19" Then
                 ErrorDesc.Text = My.Resources.Triac_short_circuit
                 PictureBox2.BackgroundImage = My.Resources.triac
-            ElseIf NoError = "20" Then
+            ElseIf ErrorCodeValue = "20" Then
                 ErrorDesc.Text = My.Resources.Low_output_volts_1_25
                 PictureBox2.BackgroundImage = My.Resources.Voltmeter
-            ElseIf NoError = "21" Then
+            ElseIf ErrorCodeValue = "21" Then
                 ErrorDesc.Text = My.Resources.High_output_volts_1_25
                 PictureBox2.BackgroundImage = My.Resources.Voltmeter
-            ElseIf NoError = "22" Then
+            ElseIf ErrorCodeValue = "22" Then
                 ErrorDesc.Text = My.Resources.Excess_output_volts_6_25
                 PictureBox2.BackgroundImage = My.Resources.Voltmeter
-            ElseIf NoError = "23" Then
+            ElseIf ErrorCodeValue = "23" Then
                 ErrorDesc.Text = My.Resources.Low_output_current_2_5A
                 PictureBox2.BackgroundImage = My.Resources.Ammeter
-            ElseIf NoError = "24" Then
+            ElseIf ErrorCodeValue = "24" Then
                 ErrorDesc.Text = My.Resources.Shorted_turn_detected_in_fitti
                 PictureBox2.BackgroundImage = My.Resources.Short1
-            ElseIf NoError = "25" Then
+            ElseIf ErrorCodeValue = "25" Then
                 ErrorDesc.Text = My.Resources.User_stop_button_pressed
                 PictureBox2.BackgroundImage = My.Resources.Stop_button
-            ElseIf NoError = "26" Then
+            ElseIf ErrorCodeValue = "26" Then
                 ErrorDesc.Text = My.Resources.Relay_unlatched
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "27" Then
+            ElseIf ErrorCodeValue = "27" Then
                 ErrorDesc.Text = My.Resources.Fitting_open_circuit
                 PictureBox2.BackgroundImage = My.Resources.Open_circuit
-            ElseIf NoError = "30" Then
+            ElseIf ErrorCodeValue = "30" Then
                 ErrorDesc.Text = My.Resources.Barcode_mode_No_fitting_connec
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "31" Then
+            ElseIf ErrorCodeValue = "31" Then
                 ErrorDesc.Text = My.Resources.Barcode_mode_Ohms_error
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "34" Then
+            ElseIf ErrorCodeValue = "34" Then
                 ErrorDesc.Text = My.Resources.Fitting_resistance_too_low
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "35" Then
+            ElseIf ErrorCodeValue = "35" Then
                 ErrorDesc.Text = My.Resources.Fitting_diameter_too_big
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "40" Then
+            ElseIf ErrorCodeValue = "40" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Temperature_co
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "41" Then
+            ElseIf ErrorCodeValue = "41" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Resistance_coe
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "42" Then
+            ElseIf ErrorCodeValue = "42" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Welding_voltag
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "43" Then
+            ElseIf ErrorCodeValue = "43" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Regulation_mod
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "44" Then
+            ElseIf ErrorCodeValue = "44" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Fitting_size
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "45" Then
+            ElseIf ErrorCodeValue = "45" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Cooling_time
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "46" Then
+            ElseIf ErrorCodeValue = "46" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Fusion_cycle_t
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "47" Then
+            ElseIf ErrorCodeValue = "47" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Energy_correct
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "48" Then
+            ElseIf ErrorCodeValue = "48" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Component_type
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "49" Then
+            ElseIf ErrorCodeValue = "49" Then
                 ErrorDesc.Text = My.Resources.Barcode_invalid_Check_digit
                 PictureBox2.BackgroundImage = My.Resources.Barcode
-            ElseIf NoError = "50" Then
+            ElseIf ErrorCodeValue = "50" Then
                 ErrorDesc.Text = My.Resources.USB_memory_Disk_full
                 PictureBox2.BackgroundImage = My.Resources.USB
-            ElseIf NoError = "51" Then
+            ElseIf ErrorCodeValue = "51" Then
                 ErrorDesc.Text = My.Resources.USB_memory_File_allocation_tab
                 PictureBox2.BackgroundImage = My.Resources.USB
-            ElseIf NoError = "52" Then
+            ElseIf ErrorCodeValue = "52" Then
                 ErrorDesc.Text = My.Resources.USB_memory_File_not_found
                 PictureBox2.BackgroundImage = My.Resources.USB
-            ElseIf NoError = "99" Then
+            ElseIf ErrorCodeValue = "99" Then
                 ErrorDesc.Text = My.Resources.Error_99_Exp_Text
                 PictureBox2.BackgroundImage = My.Resources.No_Image
-            ElseIf NoError = "112" Then
+            ElseIf ErrorCodeValue = "112" Then
                 ErrorDesc.Text = My.Resources.Error_112_Exp_Text
                 PictureBox2.BackgroundImage = My.Resources.Voltmeter
-            ElseIf NoError = "127" Then
+            ElseIf ErrorCodeValue = "127" Then
                 ErrorDesc.Text = My.Resources.Power_Off_Failure
                 PictureBox2.BackgroundImage = My.Resources.Power_off
             Else
@@ -241,7 +241,7 @@ Partial Public Class Form1
     ''' narrows the rows already in the grid.
     ''' </summary>
     Private Sub Filter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Filter.Click
-        Dim value As Integer
+        Dim rowIndex As Integer
 
         ' The filter runs only once a column is chosen from the list, because SelectedIndex is
         ' the column index.
@@ -260,9 +260,8 @@ Partial Public Class Form1
                     c.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
                 Next
 
-                ' value is the row index kept alongside the For Each, which does not use its own
-                ' loop variable.
-                value = 0
+                ' rowIndex is kept alongside the For Each, which does not use its own loop variable.
+                rowIndex = 0
 
                 ' With multi-select on, each Selected = True adds to the selection instead of
                 ' replacing it, so a row selected before the filter is unselected first.
@@ -274,17 +273,17 @@ Partial Public Class Form1
                     ' SelectedIndex is used as the column index. Cells are compared as text, so a
                     ' null or numeric cell cannot throw. An empty text box marks every row whose
                     ' cell is not empty.
-                    If Convert.ToString(DataGridView1.Rows(value).Cells(ComboBox1.SelectedIndex).Value) <> TextBox1.Text Then
-                        DataGridView1.Rows(value).Selected = True
+                    If Convert.ToString(DataGridView1.Rows(rowIndex).Cells(ComboBox1.SelectedIndex).Value) <> TextBox1.Text Then
+                        DataGridView1.Rows(rowIndex).Selected = True
                     End If
                     'Update the progress bar
                     If DataGridView1.RowCount > 1 Then
                         ' The guard avoids dividing by zero. With 5 rows the step is 100 / 4 = 25,
-                        ' so value 0 to 4 maps to 0 to 100. With 4 rows, index 2 gives 66.67,
+                        ' so rowIndex 0 to 4 maps to 0 to 100. With 4 rows, index 2 gives 66.67,
                         ' which rounds to 67 when stored.
-                        ToolStripProgressBar1.Value = (100 / (DataGridView1.RowCount - 1)) * value
+                        ToolStripProgressBar1.Value = (100 / (DataGridView1.RowCount - 1)) * rowIndex
                     End If
-                    value += 1
+                    rowIndex += 1
                 Next
 
                 'Delete all the selected rows (Non matching entries)
