@@ -18,7 +18,7 @@ Partial Public Class Form1
             For Each col As DataGridViewColumn In DataGridView1.Columns
                 col.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
             Next
-            Dim z As Integer = 0
+            Dim rowIndex As Integer = 0
             ' Multi-select must be on while marking rows; with it off, selecting one row would
             ' drop the rows already marked for removal. A row selected before the filter is
             ' unselected first.
@@ -30,16 +30,16 @@ Partial Public Class Form1
                 ' Cells(2) holds the joint date. Both picker values are cut to midnight, so a row
                 ' dated on DateTimePicker2's day with a time after midnight counts as out of
                 ' range.
-                If Convert.ToDateTime(DataGridView1.Rows(z).Cells(2).Value) < DateTimePicker1.Value.Date Or Convert.ToDateTime(DataGridView1.Rows(z).Cells(2).Value) > DateTimePicker2.Value.Date Then
-                    DataGridView1.Rows(z).Selected = True
+                If Convert.ToDateTime(DataGridView1.Rows(rowIndex).Cells(2).Value) < DateTimePicker1.Value.Date Or Convert.ToDateTime(DataGridView1.Rows(rowIndex).Cells(2).Value) > DateTimePicker2.Value.Date Then
+                    DataGridView1.Rows(rowIndex).Selected = True
                 End If
 
                 ' The guard avoids dividing by zero when the grid holds one row.
                 If DataGridView1.RowCount > 1 Then
-                    ToolStripProgressBar1.Value = (100 / (DataGridView1.RowCount - 1) * z)
+                    ToolStripProgressBar1.Value = (100 / (DataGridView1.RowCount - 1) * rowIndex)
                 End If
 
-                z += 1
+                rowIndex += 1
                 DataGridView1.Enabled = True
             Next
             ' The selection is copied first, because each Remove shrinks SelectedRows (and Mono's
@@ -310,7 +310,7 @@ Partial Public Class Form1
 
     Private Sub PopulateCharts()
         Try
-            Dim TotalErrors As Integer = 0
+            Dim TotalJoints As Integer = 0
             Array.Clear(ErrorArray, 0, ErrorArray.Length)
 
             For d As Integer = 0 To DataGridView1.Rows.Count - 1
@@ -319,13 +319,13 @@ Partial Public Class Form1
                     ' Cells(4) is the error code and is used directly as the ErrorArray index.
                     ' Code 0 counts as a good weld.
                     ErrorArray(DataGridView1.Rows(d).Cells(4).Value.ToString) += 1
-                    TotalErrors += 1
+                    TotalJoints += 1
                 End If
             Next
 
             ' Percent per visible joint. For example, 40 visible rows give 2.5, so 30 good welds
             ' show as 75.
-            Dim PercentCalc As Decimal = 100 / TotalErrors
+            Dim PercentCalc As Decimal = 100 / TotalJoints
             Chart1.Titles.Clear()
             Chart1.Series(0).Points.Clear()
 
@@ -333,7 +333,7 @@ Partial Public Class Form1
             Chart1.Series(0).Points(0).Color = Color.Green
             Chart1.Series(0).Points(0).LabelForeColor = Color.Yellow
             Chart1.Series(0).Points(0).LabelFormat = 1
-            Chart1.Series(0).Points.AddXY("#PERCENT{P0}", {(TotalErrors - ErrorArray(0)) * PercentCalc})
+            Chart1.Series(0).Points.AddXY("#PERCENT{P0}", {(TotalJoints - ErrorArray(0)) * PercentCalc})
             Chart1.Series(0).Points(1).Color = Color.Red
             Chart1.Series(0).Points(1).LabelForeColor = Color.Yellow
             Chart1.Series(0).Points(1).LabelFormat = 1
@@ -346,11 +346,10 @@ Partial Public Class Form1
             'Generate Error Chart
             Chart2.Titles.Clear()
 
-            ' Only the first 128 codes are copied, and code 0 is zeroed, so the axis scale
-            ' reflects error codes only. For example, a maximum of 12 gives an interval of
-            ' Round(2.4) = 2.
+            ' Every code is copied, and code 0 is zeroed, so the axis scale reflects error codes
+            ' only. For example, a maximum of 12 gives an interval of Round(2.4) = 2.
             Dim ExamineArray(127) As Integer
-            Array.Copy(ErrorArray, ExamineArray, 128)
+            Array.Copy(ErrorArray, ExamineArray, ErrorArray.Length)
             ExamineArray(0) = 0
 
             Chart2.Series(0).Points.Clear()
@@ -371,7 +370,7 @@ Partial Public Class Form1
             Chart2.ChartAreas("ChartArea1").Area3DStyle.Enable3D = True
             Chart2.Series(0).ToolTip = My.Resources.Error0 & "#VALX" & My.Resources._Count0 & "#VAL{0}"
             GoodWeldCountTxt.Text = ErrorArray(0).ToString
-            BadWeldCountTxt.Text = (TotalErrors - ErrorArray(0)).ToString
+            BadWeldCountTxt.Text = (TotalJoints - ErrorArray(0)).ToString
         Catch ex As Exception
 
             MessageBox.Show(ex.Message)
