@@ -29,7 +29,6 @@ Partial Public Class Form1
             Dim page As PdfSharp.Pdf.PdfPage = document.AddPage
             ' This graphics object draws the summary page; each table page below gets its own.
             Dim graph As PdfSharp.Drawing.XGraphics = PdfSharp.Drawing.XGraphics.FromPdfPage(page)
-            Dim tf As New PdfSharp.Drawing.Layout.XTextFormatter(graph)
 
             'Add background color
             Dim background As New MemoryStream()
@@ -187,7 +186,7 @@ Partial Public Class Form1
             ' This is the number of table pages. "/" gives a Double here, so Ceiling rounds a
             ' partial last page up: 25 joints at 4 per page gives 7 pages. NumberOfJoints must be
             ' above zero.
-            Dim Rows As Integer = Math.Ceiling(DataGridView1.Rows.Count / NumberOfJoints)
+            Dim PageCount As Integer = Math.Ceiling(DataGridView1.Rows.Count / NumberOfJoints)
             ' Upper bound for the row loop. The last page stops here rather than at
             ' NumberOfJoints.
             Dim MaxRows As Integer = DataGridView1.Rows.Count
@@ -205,20 +204,19 @@ Partial Public Class Form1
             ' 842-point-high page, (842 - 20) / 11 = 74.7, which rounds to 75 when stored as
             ' Integer. That makes the table 825 wide, ending at 835.
             Dim WidthK As Integer = (page.Height.Value - 20) / 11
-            ' Cell borders use 1 point. This overrides the width passed to the constructor.
-            Dim pen2 As PdfSharp.Drawing.XPen = New PdfSharp.Drawing.XPen(PdfSharp.Drawing.XColors.Gray, Math.PI)
-            pen2.Width = 1
+            ' Cell borders use 1 point.
+            Dim pen2 As PdfSharp.Drawing.XPen = New PdfSharp.Drawing.XPen(PdfSharp.Drawing.XColors.Gray, 1)
 
             'This is to stop more than 500 Pages
-            If Rows > 500 Then
-                Rows = 500
+            If PageCount > 500 Then
+                PageCount = 500
                 MsgBox(My.Resources.Maximum_of_501_pages, vbOKOnly + vbInformation)
             End If
 
-            For i = 1 To Rows
-                ' Goes from 100 / Rows up to exactly 100 on the last page, so it stays within the
-                ' bar's 0 to 100 range. With 3 pages it shows 33, 67 and 100.
-                ToolStripProgressBar1.Value = (100 / Rows) * i
+            For i = 1 To PageCount
+                ' Goes from 100 / PageCount up to exactly 100 on the last page, so it stays within
+                ' the bar's 0 to 100 range. With 3 pages it shows 33, 67 and 100.
+                ToolStripProgressBar1.Value = (100 / PageCount) * i
                 page = document.AddPage
                 ' The orientation is set before the graphics object is created from the page, so
                 ' the coordinates used below are for the landscape page.
@@ -731,8 +729,7 @@ Partial Public Class Form1
 
                 ' Nothing is saved or opened if the dialog is cancelled. The PDF built above is
                 ' then discarded.
-                Dim Result As Short = DialogSave.ShowDialog()
-                If Result = System.Windows.Forms.DialogResult.OK Then
+                If DialogSave.ShowDialog() = DialogResult.OK Then
                     document.Save(DialogSave.FileName)
                     Document_Open.Start(DialogSave.FileName)
                 End If
