@@ -44,17 +44,15 @@ Public Class Form3
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim FBD As New FolderBrowserDialog
-        Dim SFold As String
         If FBD.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            SFold = FBD.SelectedPath
-            TextBox1.Text = SFold
+            TextBox1.Text = FBD.SelectedPath
         End If
     End Sub
 
     ''' <summary>
     ''' Settings change only here, so closing the form any other way discards edits.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles SaveExit.Click
+    Private Sub SaveExit_Click(sender As Object, e As EventArgs) Handles SaveExit.Click
         My.Settings.EnableSmartSave = CheckBox1.Checked
         My.Settings.CreateSmartFolder = CheckBox2.Checked
         My.Settings.CopySourceFile = CheckBox3.Checked

@@ -19,12 +19,12 @@ Public Class Form5
             Me.RichTextBox1.SelectionColor = Color.Red
             Me.RichTextBox1.SelectionBackColor = Color.Yellow
 
-            Dim endindex As Integer = Me.txtSearch.Text.Trim().Length
+            Dim matchLength As Integer = Me.txtSearch.Text.Trim().Length
 
-            Me.RichTextBox1.Select(foundIndex, endindex)
+            Me.RichTextBox1.Select(foundIndex, matchLength)
 
             ' Moving start past the match makes the next click find the next occurrence.
-            start = foundIndex + endindex
+            start = foundIndex + matchLength
 
             Me.RichTextBox1.ScrollToCaret()
         End If
@@ -105,7 +105,7 @@ Public Class Form5
                 Decoded = Replace(Decoded, vbTab, "<TAB>")
                 Decoded = Replace(Decoded, vbLf, "<LF>")
                 Decoded = Replace(Decoded, vbCr, "<CR>")
-                Decoded = Replace(Decoded, Chr(0), "<NULL>")
+                Decoded = Replace(Decoded, vbNullChar, "<NULL>")
                 TempDecoded = Decoded
                 RichTextBox1.WordWrap = True
                 RichTextBox1.Text = Decoded
@@ -149,7 +149,7 @@ Public Class Form5
                     TempDecoded = Replace(TempDecoded, "<CR>", vbCr)
                     RichTextBox1.WordWrap = False
                     RichTextBox1.Text = TempDecoded
-                    TempDecoded = Replace(TempDecoded, Chr(0), "<NULL>")
+                    TempDecoded = Replace(TempDecoded, vbNullChar, "<NULL>")
                     Dim Fstream As Stream = textDialog.OpenFile()
                     Dim SW As New StreamWriter(Fstream)
                     SW.WriteLine(TempDecoded)
